@@ -1,0 +1,54 @@
+Partial Class F_Home
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ProgressBarMenu As System.Windows.Forms.ProgressBar
+    Friend WithEvents MenuStrip2 As System.Windows.Forms.MenuStrip
+    Friend WithEvents Opzioni As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LabelMenuTitolo As System.Windows.Forms.Label
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents IDStruttura As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents NuovoArticolo As System.Windows.Forms.Button
+    Friend WithEvents PanelInfo As System.Windows.Forms.TabControl
+    Friend WithEvents TabPageDashboard As System.Windows.Forms.TabPage
+    Friend WithEvents TabPageArticoli As System.Windows.Forms.TabPage
+    Friend WithEvents GrigliaArticoli As System.Windows.Forms.DataGridView
+    Friend WithEvents InserimentoOspiti As System.Windows.Forms.Button
+    Friend WithEvents TabPageElencoOspiti As System.Windows.Forms.TabPage
+    Friend WithEvents CMenu As System.Windows.Forms.Button
+    Friend WithEvents TimerSvegliaConnessione As System.Windows.Forms.Timer
+    Friend WithEvents Categoria As System.Windows.Forms.ComboBox
+    Friend WithEvents Tipologia As System.Windows.Forms.ComboBox
+    Friend WithEvents Home As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LogoHome As System.Windows.Forms.PictureBox
+    Friend WithEvents TimerNews As System.Windows.Forms.Timer
+    Friend WithEvents GroupBoxAggiornamento As System.Windows.Forms.GroupBox
+    Friend WithEvents ScaricaAggiornamento As System.Windows.Forms.Button
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents LabelAggiornamento As System.Windows.Forms.Label
+    Friend WithEvents GrigliaOspiti As System.Windows.Forms.DataGridView
+    Friend WithEvents CercaOspite As System.Windows.Forms.TextBox
+    Friend WithEvents LabelCercaOspite As System.Windows.Forms.Label
+    Friend WithEvents LabelCercaArticolo As System.Windows.Forms.Label
+    Friend WithEvents CercaArticolo As System.Windows.Forms.TextBox
+    Friend WithEvents TabPageElencoComande As System.Windows.Forms.TabPage
+    Friend WithEvents ConfigurazioniToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ManutenzioneToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ResetDatabaseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GrigliaTabelle As System.Windows.Forms.DataGridView
+    Friend WithEvents GrigliaComande As System.Windows.Forms.DataGridView
+    Friend WithEvents LabelInAttesaDiComandaOggi As System.Windows.Forms.Label
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents RagioneSocialeDashboard As System.Windows.Forms.Label
+    Friend WithEvents DataDelGiorno As System.Windows.Forms.Label
+    Friend WithEvents TimerData As System.Windows.Forms.Timer
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents AggiornaComande As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StampaComandeDelGiorno As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents GrigliaComandeTMP As System.Windows.Forms.DataGridView
+    Friend WithEvents GrigliaOspitiTMP As System.Windows.Forms.DataGridView
+    Friend WithEvents InformazioniInAttesaDiComandaOggi As System.Windows.Forms.PictureBox
+    Friend WithEvents Fine As System.Windows.Forms.ToolStripMenuItem
+End Class
