@@ -71,6 +71,40 @@ Friend Module Ambiente
         Esegui("postgres", "CREATE DATABASE " & NomeDB)
     End Sub
 
+    ''' <summary>
+    ''' What Avvio.Accedi_Click does once the licence check has passed: on a new database NomeDB
+    ''' the schema is made by Avvio's own table subs, then CaricaParametri, InserisciDatiDefault and
+    ''' CreaDBL run. Runs on the UI thread; Avvio is loaded as at the start and closed at the end.
+    ''' </summary>
+    Public Sub Accedi(ByVal NomeDB As String)
+        NuovoDatabase(NomeDB)
+        SuUI(Sub()
+                 Dim A = Moduli.Avvio
+                 A.Show()
+                 g_NomeDB = NomeDB
+                 g_StringaConnessioneDatabase = "provider=sqloledb;Data Source=127.0.0.1;Initial Catalog=" & g_NomeDB & ";"
+                 g_Attivato = True
+                 g_VersioneDemo = False
+                 If ConnessioneDB.State <> ConnectionState.Closed Then ConnessioneDB.Close()
+                 ConnessioneDB.ConnectionString = g_StringaConnessioneDatabase
+                 ConnessioneDB.Open()
+                 Dim Stato As String = ControllaVersione()
+                 GetType(Global.SydeRel.Avvio).GetField("AggiornamentoDatabaseTMP", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(A, Stato)
+                 ConnessioneDB.Close()
+                 A.CreaAggiornaDatabase()
+                 ConnessioneDB.Open()
+                 CaricaParametri()
+                 InserisciDatiDefault()
+                 A.CreaDBL()
+                 A.Close()
+             End Sub)
+    End Sub
+
+    ''' <summary>Every cell's text of a grid, row by row.</summary>
+    Public Function TestiGriglia(ByVal Griglia As DataGridView) As List(Of String)
+        Return Griglia.Rows.Cast(Of DataGridViewRow).SelectMany(Function(R) R.Cells.Cast(Of DataGridViewCell).Select(Function(C) CStr(C.Value & ""))).ToList
+    End Function
+
     ''' <summary>The texts of the message boxes answered since the last Dialoghi.Inizia.</summary>
     Public Messaggi As New List(Of String)
     Private Risposta As Func(Of Form, String, DialogResult)

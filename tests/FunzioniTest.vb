@@ -55,6 +55,7 @@ Public Class FunzioniTest
     Public Sub ControllaVersione_NuovoPiuVecchioUgualePiuRecente()
         NuovoDatabase("provaversione")
         g_Versione = "1.4.4"
+        ConnessioneDB.Close()
         ConnessioneDB.ConnectionString = "provider=sqloledb;Data Source=127.0.0.1;Initial Catalog=provaversione;"
         ConnessioneDB.Open()
         Try
