@@ -109,7 +109,7 @@ Partial Public Class Pranzo
         CType(Me, System.ComponentModel.ISupportInitialize).EndInit()
     End Sub
     Private WithEvents ReportHeader1 As DataDynamics.ActiveReports.ReportHeader
-    Private WithEvents Label1 As DataDynamics.ActiveReports.Label
+    Protected WithEvents Label1 As DataDynamics.ActiveReports.Label
     Private WithEvents Detail1 As DataDynamics.ActiveReports.Detail
     Private WithEvents Categoria As DataDynamics.ActiveReports.TextBox
     Private WithEvents Descrizione As DataDynamics.ActiveReports.TextBox

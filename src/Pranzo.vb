@@ -1,11 +1,14 @@
 Public Class Pranzo
 
     Dim CategoriaInserita As String
+    ''' <summary>The meal listed: Cena inherits this report for the dinner dishes.</summary>
+    Protected Tipo As String = "Pranzo"
 
     Private Sub Pranzo_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         CategoriaInserita = Nothing
-        Dim Comando As New System.Data.OleDb.OleDbCommand(TraduciQueryPerSQL("Select * From TabellaMenu WHERE Data = ? and Tipo = 'Pranzo' ORDER BY Ordine"), ConnessioneDB)
+        Dim Comando As New System.Data.OleDb.OleDbCommand(TraduciQueryPerSQL("Select * From TabellaMenu WHERE Data = ? and Tipo = ? ORDER BY Ordine"), ConnessioneDB)
         Comando.Parameters.AddWithValue("Data", g_DataPerStampaTMP.Date)
+        Comando.Parameters.AddWithValue("Tipo", Tipo)
         Me.DataSource = Comando.ExecuteReader()
     End Sub
 
