@@ -121,6 +121,7 @@ Public Class F_CercaArticoli
         ' Setting ColumnCount to 0 drops the columns from the previous refresh, so the five
         ' columns below are not added twice.
         Griglia.RowCount = 1
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Griglia.AutoGenerateColumns = False
 

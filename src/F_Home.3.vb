@@ -396,7 +396,7 @@ GestioneErrore:
                 GrigliaArticoli.Rows(n).Cells(2).Value = Rst("Descrizione")
                 GrigliaArticoli.Rows(n).Cells(3).Value = Rst("Categoria")
                 GrigliaArticoli.Rows(n).Cells(4).Value = Rst("Tipologia")
-                GrigliaArticoli.Rows(n).Cells(5).Value = Rst("Attivo")
+                GrigliaArticoli.Rows(n).Cells(5).Value = Converti10(Rst("Attivo"))
 
                 With GrigliaArticoli
 

@@ -102,6 +102,7 @@ Partial Public Class F_Home
 
         GrigliaMenuDelGiorno.DataSource = Nothing
         GrigliaMenuDelGiorno.RowCount = 1
+        GrigliaMenuDelGiorno.CurrentCell = Nothing
         GrigliaMenuDelGiorno.ColumnCount = 0
         ' Without this, binding would add a column for every field in the query, Ordine included.
         ' Only the columns inserted below are shown.
@@ -240,6 +241,7 @@ Partial Public Class F_Home
 
         GrigliaMenuDomani.DataSource = Nothing
         GrigliaMenuDomani.RowCount = 1
+        GrigliaMenuDomani.CurrentCell = Nothing
         GrigliaMenuDomani.ColumnCount = 0
         GrigliaMenuDomani.AutoGenerateColumns = False
 

@@ -514,6 +514,7 @@ errore:
         GrigliaColazione.Visible = False
         GrigliaColazione.DataSource = Nothing
         GrigliaColazione.RowCount = 1
+        GrigliaColazione.CurrentCell = Nothing
         ' Removing every column also removes the rows, so the grid comes back with RowCount 0. The
         ' empty-menu check in SalvaMenu relies on that.
         GrigliaColazione.ColumnCount = 0
@@ -768,6 +769,7 @@ errore:
         GrigliaPranzo.Visible = False
         GrigliaPranzo.DataSource = Nothing
         GrigliaPranzo.RowCount = 1
+        GrigliaPranzo.CurrentCell = Nothing
         GrigliaPranzo.ColumnCount = 0
         GrigliaPranzo.Refresh()
 
@@ -992,6 +994,7 @@ errore:
         GrigliaCena.Visible = False
         GrigliaCena.DataSource = Nothing
         GrigliaCena.RowCount = 1
+        GrigliaCena.CurrentCell = Nothing
         GrigliaCena.ColumnCount = 0
         GrigliaCena.Refresh()
 

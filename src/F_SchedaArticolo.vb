@@ -238,8 +238,11 @@ Public Class F_SchedaArticolo
         End If
         F_DatiCombo.ShowDialog()
         g_RiferimentoCombo = ""
+        ' Reloading the lists is not a change of the article.
+        Dim ModificatoPrima As Boolean = Modificato
         CaricaComboCategorie()
         CaricaComboTipologie()
+        Modificato = ModificatoPrima
     End Sub
 
     Private Sub SalvaArticolo_Click(sender As Object, e As EventArgs) Handles SalvaArticolo.Click
@@ -261,7 +264,6 @@ Public Class F_SchedaArticolo
             If NoMSGConfermaOperazione = False Then If MsgBox("Attenzione salvare le modifiche apportate all'articolo selezionato?", vbYesNo + vbQuestion) = vbNo Then Exit Sub
         End If
 
-        ' Codice links the article to menus, orders, ingredients and allergens, so it must be unique.
 
         '-------------------------------------------------------------------------------------------------   VERIFICO SE MODIFICA O INSERIMENTO
 

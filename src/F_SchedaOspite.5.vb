@@ -99,6 +99,8 @@ Partial Public Class F_SchedaOspite
 
         GrigliaDettaglio.DataSource = Nothing
         GrigliaDettaglio.RowCount = 1
+        ' Mono's grid fails removing its last column while a cell is current.
+        GrigliaDettaglio.CurrentCell = Nothing
         GrigliaDettaglio.ColumnCount = 0
 
         Dim Giorno As New DataGridViewTextBoxColumn

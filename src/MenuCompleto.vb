@@ -28,7 +28,7 @@ Public Class MenuCompleto
 
 
         If Not g_LogoIntestazione Is Nothing Then
-            LogoFull.Image = Image.FromFile(g_CartellaCondivisaFileTemporanei & "\LogoAzienda.bmp")
+            LogoFull.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(g_CartellaCondivisaFileTemporanei & "\LogoAzienda.bmp")))
             LogoFull.Visible = True
         Else
             ' With no logo, the whole page header is hidden so its space is not left blank.

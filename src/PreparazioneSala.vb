@@ -38,7 +38,7 @@ Public Class PreparazioneSala
         If Not g_LogoIntestazione Is Nothing Then
             ' The image comes from the shared folder, not from g_LogoIntestazione. Load errors are
             ' ignored, so a missing file still leaves the header visible but empty.
-            LogoFull.Image = Image.FromFile(g_CartellaCondivisaFileTemporanei & "\LogoAzienda.bmp")
+            LogoFull.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(g_CartellaCondivisaFileTemporanei & "\LogoAzienda.bmp")))
             LogoFull.Visible = True
         Else
             ' Hiding the header keeps its logo height from being reserved on each page.

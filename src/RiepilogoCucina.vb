@@ -15,7 +15,7 @@ Partial Public Class RiepilogoCucina
 On Error Resume Next
         Me.LogoFull.Image = Nothing
         If g_LogoIntestazione IsNot Nothing Then
-            Me.LogoFull.Image = Image.FromFile(g_CartellaCondivisaFileTemporanei & "\LogoAzienda.bmp")
+            Me.LogoFull.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(g_CartellaCondivisaFileTemporanei & "\LogoAzienda.bmp")))
             Me.LogoFull.Visible = True
         Else
             Me.ReportHeader1.Visible = False

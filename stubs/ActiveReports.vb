@@ -382,14 +382,14 @@ Namespace Global.DataDynamics.ActiveReports.Document
     Public Class Page
         Public W, H As Single
         Public ReadOnly Items As New List(Of PageItem)
-        ' Draws the page on a Graphics in pixels: k pixels an inch, the page's corner at (ox, oy).
-        Public Sub Draw(g As Graphics, k As Single, ox As Single, oy As Single)
-            g.PageUnit = GraphicsUnit.Pixel
+        ' Draws the page on a Graphics in pixels (or points): k of them an inch, the page's corner at (ox, oy).
+        Public Sub Draw(g As Graphics, k As Single, ox As Single, oy As Single, Optional unit As GraphicsUnit = GraphicsUnit.Pixel)
+            g.PageUnit = unit
             For Each it In Items
                 Dim x = ox + it.X * k, y = oy + it.Y * k, w = it.W * k, h = it.H * k
                 Select Case it.Kind
                     Case 0
-                        Using f As New Font(it.FontName, it.Size * k / 72, it.Style, GraphicsUnit.Pixel), br As New SolidBrush(it.Color), sf As New StringFormat(StringFormat.GenericTypographic)
+                        Using f As New Font(it.FontName, it.Size * k / 72, it.Style, GraphicsUnit.World), br As New SolidBrush(it.Color), sf As New StringFormat(StringFormat.GenericTypographic)
                             sf.Alignment = CType(it.Align, StringAlignment) : sf.FormatFlags = StringFormatFlags.NoWrap
                             g.DrawString(it.Text, f, br, New RectangleF(x, y, w, h * 1.5F), sf)
                         End Using
@@ -445,13 +445,9 @@ Namespace Global.DataDynamics.ActiveReports.Document
                 pd.DefaultPageSettings.PaperSize = New System.Drawing.Printing.PaperSize("Custom", CInt(Pages(0).W * 100), CInt(Pages(0).H * 100))
                 pd.DefaultPageSettings.Margins = New System.Drawing.Printing.Margins(0, 0, 0, 0)
                 AddHandler pd.QueryPageSettings, Sub(s, e) e.PageSettings.PaperSize = New System.Drawing.Printing.PaperSize("Custom", CInt(Pages(i).W * 100), CInt(Pages(i).H * 100))
-                ' Each page goes to the printer as a 200 dpi picture (Mono's printer Graphics places text unreliably).
+                ' Drawn in points: Mono's printer Graphics places text wrongly in its default unit (1/100 inch).
                 AddHandler pd.PrintPage, Sub(s, e)
-                                             Dim p = Pages(i)
-                                             Using bmp As New Bitmap(CInt(p.W * 200), CInt(p.H * 200)), g = Graphics.FromImage(bmp)
-                                                 g.Clear(Color.White) : p.Draw(g, 200, 0, 0)
-                                                 e.Graphics.DrawImage(bmp, 0, 0, p.W * 100, p.H * 100)
-                                             End Using
+                                             Pages(i).Draw(e.Graphics, 72, 0, 0, GraphicsUnit.Point)
                                              i += 1 : e.HasMorePages = i < Pages.Count
                                          End Sub
                 pd.Print()

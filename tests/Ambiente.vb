@@ -55,7 +55,7 @@ Friend Module Ambiente
     Public Function Esegui(ByVal NomeDB As String, ByVal Sql As String, ParamArray Valori() As Object) As DataTable
         Using C = ConnessionePostgreSQL(NomeDB), Cmd As New Npgsql.NpgsqlCommand(Sql, C)
             For Each V In Valori
-                Cmd.Parameters.AddWithValue(V)
+                Cmd.Parameters.Add(New Npgsql.NpgsqlParameter With {.Value = V})
             Next
             Dim T As New DataTable
             Using R = Cmd.ExecuteReader()
