@@ -304,6 +304,7 @@ Errore:
 
         Griglia.DataSource = Nothing
         Griglia.RowCount = 1
+        Griglia.CurrentCell = Nothing
         Griglia.ColumnCount = 0
         Griglia.AutoGenerateColumns = False
 

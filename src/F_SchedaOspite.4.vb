@@ -173,6 +173,8 @@ ErroreModifica:
         Clipboard.Clear()
         Clipboard.SetText(TestoEmailTMP)
         MsgBox("Testo copiato in memoria...", MsgBoxStyle.Information)
+        F_TestoEmail.TestoEmail.Text = SistemaStringaPerEmail(TestoEmailTMP)
+        F_TestoEmail.ShowDialog()
     End Sub
 
 

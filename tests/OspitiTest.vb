@@ -70,18 +70,25 @@ Public Class OspitiTest
 
                  ' An order on the last day goes when the stay is shortened; then a new code.
                  Esegui(Db, "INSERT INTO tabellacomande (data, codiceidentificativo, denominazione, numerocamera) VALUES (current_date + 2, '" & Codice & "', 'Bianchi Anna', '12')")
-                 Dim NuovoCodice As String = ""
+                 Dim NuovoCodice As String = "", TestoMostrato As String = ""
+                 g_TestoEmail = "Gentile %Denominazione%," & vbCr & "codice %CodiceOspite%"
+                 Azioni(GetType(F_TestoEmail)) = Sub(F)
+                                                     TestoMostrato = CType(F, F_TestoEmail).TestoEmail.Text
+                                                     F.Close()
+                                                 End Sub
                  Azioni(GetType(F_SchedaOspite)) = Sub(F)
                                                        Dim S As F_SchedaOspite = F
                                                        S.DataPartenza.Value = Today.AddDays(1)
                                                        S.SalvaOspite.PerformClick()
                                                        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(S.ModificaCodiceIdentificativo, {EventArgs.Empty})
                                                        NuovoCodice = S.CodiceIdentificativo.Text
+                                                       S.PreparaTestoEmail.PerformClick()
                                                        S.Chiudi.PerformClick()
                                                    End Sub
                  Guida(Sub() Clicca(Moduli.F_Home.GrigliaOspiti, 7, 0))
                  Assert.Contains("Il codice dell'ospite è stato modificato!", Messaggi)
                  Assert.NotEqual(Codice, NuovoCodice)
+                 Assert.Equal("Gentile Bianchi Anna," & vbCrLf & "codice " & NuovoCodice & vbCrLf, TestoMostrato)
                  Assert.Equal({Oggi & " HB //2 " & NuovoCodice & " 12", Domani & " HB 2// " & NuovoCodice & " 12"}, Dettaglio(Db))
                  Assert.Equal(0, Esegui(Db, "SELECT * FROM tabellacomande").Rows.Count)
                  Assert.Equal(NuovoCodice, Esegui(Db, "SELECT codiceidentificativo FROM tabellaospiti").Rows(0)(0))

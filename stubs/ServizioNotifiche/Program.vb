@@ -3,7 +3,7 @@
 ' registered in webservicesyderel.Tokens; nothing is really sent: a registered device counts as reached.
 ' Run: mono ServizioNotifiche.exe [address, default http://127.0.0.1:8089/]
 Module Program
-    Const Server As String = "Host=127.0.0.1;Port=5432;Username=syderel;Password=syderel;Database="
+    Const Server As String = "Host=127.0.0.1;Port=5432;Username=syderel;Password=syderel;Pooling=false;Database="
 
     Sub Main(ByVal Argomenti As String())
         Dim Ascoltatore As New System.Net.HttpListener
