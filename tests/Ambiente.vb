@@ -51,11 +51,11 @@ Friend Module Ambiente
         Return C
     End Function
 
-    ''' <summary>Runs SQL straight on a PostgreSQL database (to set up or read back what a test needs).</summary>
+    ''' <summary>Runs SQL straight on a PostgreSQL database (to set up or read back what a test needs); values as @p0, @p1 ...</summary>
     Public Function Esegui(ByVal NomeDB As String, ByVal Sql As String, ParamArray Valori() As Object) As DataTable
         Using C = ConnessionePostgreSQL(NomeDB), Cmd As New Npgsql.NpgsqlCommand(Sql, C)
-            For Each V In Valori
-                Cmd.Parameters.Add(New Npgsql.NpgsqlParameter With {.Value = V})
+            For i = 0 To Valori.Length - 1
+                Cmd.Parameters.AddWithValue("p" & i, Valori(i))
             Next
             Dim T As New DataTable
             Using R = Cmd.ExecuteReader()
