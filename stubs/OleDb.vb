@@ -28,6 +28,12 @@ Namespace Global.System.Data.OleDb
         End Property
 
         Public Sub Open()
+            ' A Jet database is its .mdb file: where the file is there and its database is not (a new
+            ' server), Catalog.Create makes the database again.
+            If ConnectionString Like "*Jet.OLEDB*" AndAlso IO.File.Exists(Text.RegularExpressions.Regex.Match(ConnectionString, "Data Source=([^;]*)", Text.RegularExpressions.RegexOptions.IgnoreCase).Groups(1).Value) Then
+                Dim Catalogo As New Global.ADOX.Catalog
+                Catalogo.Create(ConnectionString)
+            End If
             If State = ConnectionState.Closed Then Cn = New Npgsql.NpgsqlConnection(Indirizzo(ConnectionString))
             OleDbCommand.Prova(Function()
                                    Cn.Open()
