@@ -213,7 +213,7 @@ Public Class Avvio
                 Accedi.Enabled = True
                 ' After opening the download page, the End below terminates the whole application,
                 ' not just this form.
-                Process.Start("http://www.menuospiti.example/download")
+                ApriIndirizzo("http://www.menuospiti.example/download")
                 Me.Cursor = Cursors.Default
                 End
 
@@ -1128,7 +1128,7 @@ Public Class Avvio
         If ChromeTMP <> "" Then
             Process.Start(ChromeTMP, "https://www.menuospiti.example/recuperopw/" & CriptaEMAIL(strEmail))
         Else
-            Process.Start("https://www.menuospiti.example/recuperopw/" & CriptaEMAIL(strEmail))
+            ApriIndirizzo("https://www.menuospiti.example/recuperopw/" & CriptaEMAIL(strEmail))
         End If
 
         On Error GoTo 0
@@ -1187,7 +1187,7 @@ Public Class Avvio
         If ChromeTMP <> "" Then
             Process.Start(ChromeTMP, "https://www.menuospiti.example/recuperopw/" & CriptaEMAIL(strEmail))
         Else
-            Process.Start("https://www.menuospiti.example/recuperopw/" & CriptaEMAIL(strEmail))
+            ApriIndirizzo("https://www.menuospiti.example/recuperopw/" & CriptaEMAIL(strEmail))
         End If
 
 
@@ -1205,7 +1205,7 @@ Public Class Avvio
         If ChromeTMP <> "" Then
             Process.Start(ChromeTMP, "https://www.menuospiti.example/registrazione/")
         Else
-            Process.Start("https://www.menuospiti.example/registrazione/")
+            ApriIndirizzo("https://www.menuospiti.example/registrazione/")
         End If
 
     End Sub

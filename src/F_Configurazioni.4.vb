@@ -124,7 +124,7 @@ Partial Public Class F_Configurazioni
             ' default handler.
             Process.Start(ChromeInstallato(), LabelRiepilogoCucinaWeb.Text & CodiceRiepilogoCucinaWeb.Text)
         Else
-            Process.Start(LabelRiepilogoCucinaWeb.Text & CodiceRiepilogoCucinaWeb.Text)
+            ApriIndirizzo(LabelRiepilogoCucinaWeb.Text & CodiceRiepilogoCucinaWeb.Text)
         End If
         On Error GoTo 0
     End Sub

@@ -545,7 +545,7 @@ Partial Public Class F_Home
                 If MsgBox("Attenzione, il software si chiuderà automaticamente e partirà il download della nuova versione!", vbInformation + vbOKCancel) = vbCancel Then
                     End
                 End If
-                Process.Start("http://www.aggiornamenti-software.example/download")
+                ApriIndirizzo("http://www.aggiornamenti-software.example/download")
                 Me.Close()
                 End
             End If
@@ -563,7 +563,7 @@ Partial Public Class F_Home
             Exit Sub
         End If
 
-        Process.Start("http://www.aggiornamenti-software.example/download")
+        ApriIndirizzo("http://www.aggiornamenti-software.example/download")
         Me.Close()
         End
 

@@ -545,7 +545,7 @@ Partial Public Class F_Home
         If ChromeInstallato() <> "" Then
             Process.Start(ChromeInstallato(), "https://www.menuhotel.example/")
         Else
-            Process.Start("https://www.menuhotel.example/")
+            ApriIndirizzo("https://www.menuhotel.example/")
         End If
 
         On Error GoTo 0

@@ -190,7 +190,7 @@ ErroreModifica:
         TestoEmailTMP = TestoEmailTMP.Replace("%RagioneSociale%", g_RagioneSocialeInConfigurazioni)
         ' Opens the default mail client with a fixed subject and the guest's address taken as
         ' typed.
-        System.Diagnostics.Process.Start("mailto:" & Email.Text & "?subject=Credenziali software SydeRel&body=" & EliminaInvio(SostituisciLettereAccentate(TestoEmailTMP)))
+        ApriIndirizzo("mailto:" & Email.Text & "?subject=Credenziali software SydeRel&body=" & EliminaInvio(SostituisciLettereAccentate(TestoEmailTMP)))
     End Sub
 
     ''' <summary>

@@ -181,6 +181,14 @@ Module Funzioni
         End Try
     End Function
 
+    ''' <summary>
+    ''' Hands a web or mailto: address to the desktop's opener. Mono's Process.Start of an address
+    ''' no longer passes it to xdg-open (since 6.6), so there xdg-open is called by name.
+    ''' </summary>
+    Public Sub ApriIndirizzo(ByVal Indirizzo As String)
+        If Type.GetType("Mono.Runtime") Is Nothing Then Process.Start(Indirizzo) Else Process.Start("xdg-open", """" & Indirizzo.Replace("""", "%22") & """")
+    End Sub
+
     Public Function ChromeInstallato() As String
         Try
             For Each Percorso As String In {My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\App Paths\chrome.exe", "", "") & "",

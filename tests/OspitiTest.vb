@@ -105,6 +105,36 @@ Public Class OspitiTest
              End Sub)
     End Sub
 
+    ' "Invia Email" hands the mailto: address to xdg-open, which gives it to $BROWSER (here a script that keeps it).
+    <Fact>
+    Public Sub Ospite_InviaEmailApreIlMailto()
+        Dim Registro As String = IO.Path.GetTempFileName(), Browser As String = Registro & ".sh"
+        IO.File.WriteAllText(Browser, "#!/bin/sh" & vbLf & "echo ""$1"" > " & Registro & vbLf)
+        Process.Start("chmod", "+x " & Browser).WaitForExit()
+        Environment.SetEnvironmentVariable("BROWSER", Browser)
+        Accedi("ospiti_email")
+        g_TestoEmail = "Codice %CodiceOspite%"
+        Dim Codice As String = ""
+        SuUI(Sub()
+                 Moduli.F_Home.Show()
+                 Codice = CreaOspite("Neri Paolo")
+                 Azioni(GetType(F_SchedaOspite)) = Sub(F)
+                                                       CType(F, F_SchedaOspite).Email.Text = "neri@example.com"
+                                                       CType(F, F_SchedaOspite).InviaEmail.PerformClick()
+                                                       CType(F, F_SchedaOspite).Chiudi.PerformClick()
+                                                   End Sub
+                 Guida(Sub() Clicca(Moduli.F_Home.GrigliaOspiti, 7, 0))
+                 Moduli.F_Home.Dispose()
+             End Sub)
+        For i = 1 To 50
+            If IO.File.ReadAllText(Registro) <> "" Then Exit For
+            Threading.Thread.Sleep(200)
+        Next
+        Assert.Equal("mailto:neri@example.com?subject=Credenziali software SydeRel&body=Codice " & Codice & vbLf, IO.File.ReadAllText(Registro))
+        IO.File.Delete(Registro) : IO.File.Delete(Browser)
+        Environment.SetEnvironmentVariable("BROWSER", Nothing)
+    End Sub
+
     <Fact>
     Public Sub Comanda_DallaGrigliaSoggiornoRicaricataCancellataVuotaRifiutata()
         Const Db As String = "ospiti_comanda"
