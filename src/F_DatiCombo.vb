@@ -79,11 +79,11 @@ Public Class F_DatiCombo
 
         RegistrazioneCompletata = False
         Griglia.EndEdit()
-        Esegui("DELETE FROM TabellaDatiCombo WHERE RiferimentoCombo = ?", g_RiferimentoCombo)
+        EseguiComando("DELETE FROM TabellaDatiCombo WHERE RiferimentoCombo = ?", g_RiferimentoCombo)
         For Each Riga As DataGridViewRow In Griglia.Rows
             If Trim(Convert.ToString(Riga.Cells(0).Value)) <> "" Then
                 NumeroRiga += 1
-                Esegui("INSERT INTO TabellaDatiCombo (NumeroRiga, RiferimentoCombo, Descrizione) VALUES (?, ?, ?)", NumeroRiga, g_RiferimentoCombo, Trim(Riga.Cells(0).Value))
+                EseguiComando("INSERT INTO TabellaDatiCombo (NumeroRiga, RiferimentoCombo, Descrizione) VALUES (?, ?, ?)", NumeroRiga, g_RiferimentoCombo, Trim(Riga.Cells(0).Value))
             End If
         Next
 
@@ -98,17 +98,6 @@ Public Class F_DatiCombo
 MIOERRORE:
         MsgBox("Errore generico: " & Err.Description, MsgBoxStyle.Critical)
         End
-    End Sub
-
-    Private Sub Esegui(ByVal Sql As String, ByVal ParamArray Valori() As Object)
-        Dim Comando As New OleDb.OleDbCommand
-        Comando.CommandText = TraduciQueryPerSQL(Sql)
-        Comando.Connection = ConnessioneDB
-        For Each Valore As Object In Valori
-            Comando.Parameters.AddWithValue("?", Valore)
-        Next
-        Comando.ExecuteNonQuery()
-        Comando.Dispose()
     End Sub
 
     Private Sub Chiudi_Click(sender As Object, e As EventArgs) Handles Chiudi.Click

@@ -282,7 +282,7 @@ Public Class F_SchedaArticolo
         Else                                   'INSERIMENTO NUOVO RECORD
             g_Comando = "INSERT INTO TabellaArticoli (" & String.Join(", ", Colonne) & ") VALUES (" & String.Join(", ", Enumerable.Repeat("?", Colonne.Count)) & ")"
         End If
-        Esegui(g_Comando, Valori.ToArray())
+        EseguiComando(g_Comando, Valori.ToArray())
 
         If Not Esiste Then
             g_Comando = "Select TOP 1 Indice from TabellaArticoli where indice > 0 order by indice desc"
@@ -315,10 +315,10 @@ MIOERRORE:
     ''' Replaces the article's rows of every language; NumeroRiga is the grid position from 1.
     ''' </summary>
     Private Sub SalvaRighe(ByVal Tabella As String, ByVal Righe() As List(Of String))
-        Esegui("DELETE FROM " & Tabella & " WHERE CodiceArticoloAssociato = ?", Trim(Codice.Text))
+        EseguiComando("DELETE FROM " & Tabella & " WHERE CodiceArticoloAssociato = ?", Trim(Codice.Text))
         For I = 0 To 3
             For N = 0 To Righe(I).Count - 1
-                Esegui("INSERT INTO " & Tabella & " (NumeroRiga, CodiceArticoloAssociato, Descrizione, Lingua) VALUES (?, ?, ?, ?)", CShort(N + 1), Trim(Codice.Text), Righe(I)(N), Lingua.Items(I).ToString())
+                EseguiComando("INSERT INTO " & Tabella & " (NumeroRiga, CodiceArticoloAssociato, Descrizione, Lingua) VALUES (?, ?, ?, ?)", CShort(N + 1), Trim(Codice.Text), Righe(I)(N), Lingua.Items(I).ToString())
             Next
         Next
     End Sub
@@ -337,25 +337,14 @@ MIOERRORE:
         Comando.Dispose()
     End Function
 
-    Private Sub Esegui(ByVal Sql As String, ByVal ParamArray Valori() As Object)
-        Dim Comando As New OleDb.OleDbCommand
-        Comando.CommandText = TraduciQueryPerSQL(Sql)
-        Comando.Connection = ConnessioneDB
-        For Each Valore As Object In Valori
-            Comando.Parameters.AddWithValue("?", Valore)
-        Next
-        Comando.ExecuteNonQuery()
-        Comando.Dispose()
-    End Sub
-
     Private Sub CancellaArticolo_Click(sender As Object, e As EventArgs) Handles CancellaArticolo.Click
         If Val(Indice.Text) = 0 Then MsgBox("Nessun articolo da cancellare!", vbCritical + vbOKOnly) : Exit Sub
         ' No is the default button, so Enter does not delete.
         If MsgBox("Attenzione, cancellare l'articolo: " & Descrizione.Text & " ?", vbQuestion + vbYesNo + vbDefaultButton2) = vbNo Then Exit Sub
 
-        Esegui("DELETE from TabellaArticoli where Indice = ?", CInt(Val(Indice.Text)))
-        Esegui("DELETE FROM TabellaIngredienti WHERE CodiceArticoloAssociato = ?", Codice.Text)
-        Esegui("DELETE FROM TabellaAllergeni WHERE CodiceArticoloAssociato = ?", Codice.Text)
+        EseguiComando("DELETE from TabellaArticoli where Indice = ?", CInt(Val(Indice.Text)))
+        EseguiComando("DELETE FROM TabellaIngredienti WHERE CodiceArticoloAssociato = ?", Codice.Text)
+        EseguiComando("DELETE FROM TabellaAllergeni WHERE CodiceArticoloAssociato = ?", Codice.Text)
 
         PulisciCampi()
         Modificato = False

@@ -189,6 +189,18 @@ Module Funzioni
         If Type.GetType("Mono.Runtime") Is Nothing Then Process.Start(Indirizzo) Else Process.Start("xdg-open", """" & Indirizzo.Replace("""", "%22") & """")
     End Sub
 
+    ''' <summary>Runs Sql on ConnessioneDB with the values for its ? in order.</summary>
+    Public Sub EseguiComando(ByVal Sql As String, ByVal ParamArray Valori() As Object)
+        Dim Comando As New OleDb.OleDbCommand
+        Comando.CommandText = TraduciQueryPerSQL(Sql)
+        Comando.Connection = ConnessioneDB
+        For Each Valore As Object In Valori
+            Comando.Parameters.AddWithValue("?", Valore)
+        Next
+        Comando.ExecuteNonQuery()
+        Comando.Dispose()
+    End Sub
+
     Public Function ChromeInstallato() As String
         Try
             For Each Percorso As String In {My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\App Paths\chrome.exe", "", "") & "",
