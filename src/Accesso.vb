@@ -190,7 +190,14 @@ Public Class Avvio
         'CONTROLLA VERSIONE DATABASE
         '---------------------------------------------------------------------------
         ConnessioneDB.ConnectionString = g_StringaConnessioneDatabase
-        ConnessioneDB.Open()
+        Try
+            ConnessioneDB.Open()
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+            Accedi.Enabled = True
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End Try
 
         ' The Select below handles "CreaDatabase" and "EseguiAggiornamento" by building or
         ' updating the schema, handles "VersioneDBPiuRecente" by stopping the program, goes on
