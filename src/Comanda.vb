@@ -7,10 +7,13 @@ Public Class Comanda
     Dim sqlString As String
     Dim reader As OleDbDataReader
     Dim CategoriaInserita As String
+    Dim AltezzaDettaglio As Single
 
     Private Sub Comanda_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
 
         Dim cmd As New OleDbCommand ' create the command object
+
+        AltezzaDettaglio = Me.Detail1.Height
 
         RagioneSociale.Text = g_RagioneSocialeInConfigurazioni
         NumeroCamera.Text = g_NumeroCameraPerStampaComandeTMP
@@ -81,6 +84,7 @@ Public Class Comanda
     ''' </summary>
     Private Sub Detail1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail1.Format
         If ConvertiInNumero(Qta.Text) > 0 Then
+            Me.Detail1.Height = AltezzaDettaglio
             ' The divider is drawn only on the first printed row of each category, which relies on
             ' the ORDER BY keeping a category's rows adjacent.
             If CategoriaInserita <> Categoria.Text Then
