@@ -7,14 +7,15 @@ Public Class F_AnteprimaDiStampa
 
 
     Private Sub F_AnteprimaDiStampa_Load(sender As Object, e As EventArgs) Handles Me.Load
-        ' Any failing step in the load is skipped and the rest still runs, including a toolbar
+        ' Any failing step in the toolbar setup is skipped and the rest still runs, including a toolbar
         ' index that is not present.
         On Error Resume Next
 
         Viewer1.Top = 0
         Viewer1.Left = 0
-        Viewer1.Height = Me.Height
-        Viewer1.Width = Me.Width
+        Viewer1.Height = Me.ClientSize.Height
+        Viewer1.Width = Me.ClientSize.Width
+        Viewer1.Dock = DockStyle.Fill
 
         If (g_Attivato) Then
             ' INSERISCI nuovo bottone per salvare in pdf
@@ -74,6 +75,7 @@ Public Class F_AnteprimaDiStampa
 
         ' APRO REPORT CHE DEVE ESSERE SALVATO IN G_REPORTSTAMPA
         ' SOPRA SLECTALDO 
+        On Error GoTo ErrReport
         Select Case g_ReportStampa
 
             Case "RiepilogoCucina"
@@ -112,9 +114,13 @@ Public Class F_AnteprimaDiStampa
 
 
         On Error GoTo 0
+        Exit Sub
+ErrReport:
+        MsgBox(Err.Description, vbCritical)
+        Me.Close()
     End Sub
     Private Sub Viewer1_ToolClick(sender As Object, e As DataDynamics.ActiveReports.Toolbar.ToolClickEventArgs) Handles Viewer1.ToolClick
-        ' Errors show their message, then Resume Next carries on after the failing line.
+        ' Errors show their message, then the handler leaves the procedure.
         On Error GoTo Err
         If (e.Tool.Id = 42) Then
             Dim S As New SaveFileDialog
@@ -139,6 +145,6 @@ deb:
         Exit Sub
 Err:
         MsgBox(Err.Description)
-        Resume Next
+        Resume deb
     End Sub
 End Class
