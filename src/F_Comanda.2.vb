@@ -13,6 +13,7 @@ Partial Public Class F_Comanda
             Case MsgBoxResult.Yes
 
                 NoMSGConfermaOperazione = True
+                RegistrazioneCompletata = False
                 SalvaComanda_Click("", AcceptButton)
                 NoMSGConfermaOperazione = False
 
@@ -198,7 +199,7 @@ Partial Public Class F_Comanda
         If AnnotazioniColazione.Visible = True Then AnnotazioniColazione.Focus()
         If AnnotazioniPranzo.Visible = True Then AnnotazioniPranzo.Focus()
         If AnnotazioniCena.Visible = True Then AnnotazioniCena.Focus()
-        On Error GoTo 0
+        On Error GoTo LaGestioneErrori
 
         If GrigliaColazione.RowCount = 0 And GrigliaPranzo.RowCount = 0 And GrigliaCena.RowCount = 0 Then 'verifica esistenza menu
 
