@@ -393,6 +393,7 @@ Errore:
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            Exit Sub
         Finally
         End Try
 
@@ -525,8 +526,8 @@ Errore:
     Private Sub Griglia_KeyDown(sender As Object, e As KeyEventArgs) Handles Griglia.KeyDown
         If e.KeyCode = Keys.Return Then
             e.SuppressKeyPress = True
+            e.Handled = True
         End If
-        e.Handled = True
     End Sub
 
     ''' <summary>
