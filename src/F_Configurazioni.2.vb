@@ -254,15 +254,10 @@ Partial Public Class F_Configurazioni
                 File.Delete(g_CartellaCondivisaFileTemporanei + "\LogoAzienda.bmp")
             End If
 
-            ' The old rows are removed before the insert so the table holds a single logo, since
-            ' CaricaImmagine shows only the first row it reads. By this point the previous logo is
-            ' already gone from the database.
-            CancellaImmagineDB()
-
             'o era un nuovo logo o era stato modificato il logo esistente
             'copio l'immagine nei file temporanei, poi quello lo metto nel database
             'copio l'immagine in un file appoggio
-            File.Copy(PercorsoImmagine.Text, g_CartellaCondivisa + "\immagineTMP.bmp")
+            File.Copy(PercorsoImmagine.Text, g_CartellaCondivisa + "\immagineTMP.bmp", True)
 
             'leggo il file in un buffer
             Dim flussoFile As FileStream
@@ -278,6 +273,11 @@ Partial Public Class F_Configurazioni
             flussoFile.Read(immaginiBuffer, 0, Convert.ToInt32(flussoFile.Length()))
 
             flussoFile.Close()
+
+            ' The old rows are removed only now that the new image has been read, and before the
+            ' insert, so the table holds a single logo, since CaricaImmagine shows only the first
+            ' row it reads.
+            CancellaImmagineDB()
 
             'ora scrivo il file nel database
             Dim sql As String
@@ -385,10 +385,11 @@ Partial Public Class F_Configurazioni
 
                 Dim MiaImmagineBM As New Bitmap(MioFlussoMemoria)
 
-                LogoAzienda.Image = MiaImmagineBM
+                LogoAzienda.Image = New Bitmap(MiaImmagineBM)
                 ' StretchImage fills the box and does not keep the image's aspect ratio.
                 LogoAzienda.SizeMode = PictureBoxSizeMode.StretchImage
 
+                MiaImmagineBM.Dispose()
                 MioFlussoMemoria.Close()
             Else
                 ' non c'e' immagine. Non e' possibile
