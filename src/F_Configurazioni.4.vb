@@ -8,107 +8,112 @@ Partial Public Class F_Configurazioni
 
         Dim MyCONNWEBSERVICE As New OleDbConnection
         Dim MyCMD As New OleDbCommand
-        Dim MySQLWEBSERVICE As OleDbDataReader
+        Dim MySQLWEBSERVICE As OleDbDataReader = Nothing
 
         MyCONNWEBSERVICE.ConnectionString = "provider=sqloledb;Data Source=203.0.113.10;Initial Catalog=WebServiceSyderel;User Id=<user>;Password=<password>;"
-        ' The connection is opened for both branches and closed at the end. There is no error
-        ' handler here, so a failure in any step goes up to the caller.
-        MyCONNWEBSERVICE.Open()
+        ' The connection is opened for both branches and closed in Finally, also after a failing
+        ' step. There is no Catch here, so the failure still goes up to the caller.
+        Try
+            MyCONNWEBSERVICE.Open()
 
-        ' An empty code removes the published row for this structure. Only rows with RiepilogoWeb
-        ' = 1 are touched in either branch.
-        If CodiceRiepilogoCucinaWeb.Text = "" Then
+            ' An empty code removes the published row for this structure. Only rows with RiepilogoWeb
+            ' = 1 are touched in either branch.
+            If CodiceRiepilogoCucinaWeb.Text = "" Then
 
-            g_Comando = "DELETE from Tokens " & _
-                        "where IDStruttura = ? and RiepilogoWeb = 1 "
-
-
-            MyCMD.CommandText = TraduciQueryPerSQL(g_Comando)
-            ' Concatenating with "" passes a string, and Nothing becomes an empty string.
-            MyCMD.Parameters.AddWithValue("IDStruttura", g_IDStruttura & "")
-
-            MyCMD.Connection = MyCONNWEBSERVICE
-            MyCMD.ExecuteNonQuery()
-
-            MyCMD.Dispose()
-        Else
-            ' Only the presence of a row is checked. Its contents decide nothing, and they pick
-            ' UPDATE or INSERT.
-            g_Comando = "Select * from Tokens where IDStruttura = ? and RiepilogoWeb = 1 "
-
-            MyCMD.CommandText = TraduciQueryPerSQL(g_Comando)
-            MyCMD.Parameters.AddWithValue("IDStruttura", g_IDStruttura & "")
-            MyCMD.Connection = MyCONNWEBSERVICE
+                g_Comando = "DELETE from Tokens " & _
+                            "where IDStruttura = ? and RiepilogoWeb = 1 "
 
 
-            MySQLWEBSERVICE = MyCMD.ExecuteReader()
-
-            ' OLE DB ignores parameter names and binds by position, so the Select parameter is
-            ' cleared before the same command object gets the write statement's parameters.
-            MyCMD.Parameters.Clear()
-
-            If MySQLWEBSERVICE.HasRows = True Then
-
-                ' The UPDATE writes the same values as the INSERT below, so the row looks the same
-                ' whether it was created or overwritten. CodiceOspite is always reset to Null.
-                g_Comando = "UPDATE Tokens SET "
-                g_Comando = g_Comando & "IDStruttura = ?, "
-                g_Comando = g_Comando & "CodiceOspite = Null, "
-                g_Comando = g_Comando & "Token = ?, "
-                g_Comando = g_Comando & "NomeDB = ?, "
-                g_Comando = g_Comando & "Attivo = 1, "
-                g_Comando = g_Comando & "role = 'user', "
-                g_Comando = g_Comando & "staylogin = 1, "
-                g_Comando = g_Comando & "RagioneSociale = ?, "
-                g_Comando = g_Comando & "RiepilogoWeb = 1 "
-
-                g_Comando = g_Comando & "Where IDStruttura = ? and RiepilogoWeb = 1  "
-
-                ' These must follow the order of the ? placeholders: IDStruttura, Token, NomeDB,
-                ' RagioneSociale, then the WHERE IDStruttura. The last one has its own name only
-                ' so the two IDStruttura values stay distinct.
+                MyCMD.CommandText = TraduciQueryPerSQL(g_Comando)
+                ' Concatenating with "" passes a string, and Nothing becomes an empty string.
                 MyCMD.Parameters.AddWithValue("IDStruttura", g_IDStruttura & "")
-                ' The stored token is the structure ID followed by the typed code, for example ID
-                ' 12 and code ABC give 12ABC.
-                MyCMD.Parameters.AddWithValue("Token", g_IDStruttura & CodiceRiepilogoCucinaWeb.Text)
-                MyCMD.Parameters.AddWithValue("NomeDB", g_NomeDB & "")
-                MyCMD.Parameters.AddWithValue("RagioneSociale", ConvertiInStringa(g_RagioneSocialeInConfigurazioni) & "")
-                MyCMD.Parameters.AddWithValue("IDStrutturaWhere", g_IDStruttura & "")
 
+                MyCMD.Connection = MyCONNWEBSERVICE
+                MyCMD.ExecuteNonQuery()
+
+                MyCMD.Dispose()
             Else
-                g_Comando = "INSERT INTO Tokens (IDStruttura, CodiceOspite, Token, NomeDB, Attivo, role, staylogin, RagioneSociale, RiepilogoWeb)" & _
-                            "VALUES (" & _
-                            "?, " & _
-                            "Null, " & _
-                            "?, " & _
-                            "?, " & _
-                            "1, " & _
-                            "'user', " & _
-                            "1, " & _
-                            "?, " & _
-                            "1 " & _
-                            ")"
+                ' Only the presence of a row is checked. Its contents decide nothing, and they pick
+                ' UPDATE or INSERT.
+                g_Comando = "Select * from Tokens where IDStruttura = ? and RiepilogoWeb = 1 "
 
+                MyCMD.CommandText = TraduciQueryPerSQL(g_Comando)
                 MyCMD.Parameters.AddWithValue("IDStruttura", g_IDStruttura & "")
-                MyCMD.Parameters.AddWithValue("Token", g_IDStruttura & CodiceRiepilogoCucinaWeb.Text)
-                MyCMD.Parameters.AddWithValue("NomeDB", g_NomeDB & "")
-                MyCMD.Parameters.AddWithValue("RagioneSociale", ConvertiInStringa(g_RagioneSocialeInConfigurazioni) & "")
+                MyCMD.Connection = MyCONNWEBSERVICE
+
+
+                MySQLWEBSERVICE = MyCMD.ExecuteReader()
+
+                ' OLE DB ignores parameter names and binds by position, so the Select parameter is
+                ' cleared before the same command object gets the write statement's parameters.
+                MyCMD.Parameters.Clear()
+
+                If MySQLWEBSERVICE.HasRows = True Then
+
+                    ' The UPDATE writes the same values as the INSERT below, so the row looks the same
+                    ' whether it was created or overwritten. CodiceOspite is always reset to Null.
+                    g_Comando = "UPDATE Tokens SET "
+                    g_Comando = g_Comando & "IDStruttura = ?, "
+                    g_Comando = g_Comando & "CodiceOspite = Null, "
+                    g_Comando = g_Comando & "Token = ?, "
+                    g_Comando = g_Comando & "NomeDB = ?, "
+                    g_Comando = g_Comando & "Attivo = 1, "
+                    g_Comando = g_Comando & "role = 'user', "
+                    g_Comando = g_Comando & "staylogin = 1, "
+                    g_Comando = g_Comando & "RagioneSociale = ?, "
+                    g_Comando = g_Comando & "RiepilogoWeb = 1 "
+
+                    g_Comando = g_Comando & "Where IDStruttura = ? and RiepilogoWeb = 1  "
+
+                    ' These must follow the order of the ? placeholders: IDStruttura, Token, NomeDB,
+                    ' RagioneSociale, then the WHERE IDStruttura. The last one has its own name only
+                    ' so the two IDStruttura values stay distinct.
+                    MyCMD.Parameters.AddWithValue("IDStruttura", g_IDStruttura & "")
+                    ' The stored token is the structure ID followed by the typed code, for example ID
+                    ' 12 and code ABC give 12ABC.
+                    MyCMD.Parameters.AddWithValue("Token", g_IDStruttura & CodiceRiepilogoCucinaWeb.Text)
+                    MyCMD.Parameters.AddWithValue("NomeDB", g_NomeDB & "")
+                    MyCMD.Parameters.AddWithValue("RagioneSociale", ConvertiInStringa(g_RagioneSocialeInConfigurazioni) & "")
+                    MyCMD.Parameters.AddWithValue("IDStrutturaWhere", g_IDStruttura & "")
+
+                Else
+                    g_Comando = "INSERT INTO Tokens (IDStruttura, CodiceOspite, Token, NomeDB, Attivo, role, staylogin, RagioneSociale, RiepilogoWeb)" & _
+                                "VALUES (" & _
+                                "?, " & _
+                                "Null, " & _
+                                "?, " & _
+                                "?, " & _
+                                "1, " & _
+                                "'user', " & _
+                                "1, " & _
+                                "?, " & _
+                                "1 " & _
+                                ")"
+
+                    MyCMD.Parameters.AddWithValue("IDStruttura", g_IDStruttura & "")
+                    MyCMD.Parameters.AddWithValue("Token", g_IDStruttura & CodiceRiepilogoCucinaWeb.Text)
+                    MyCMD.Parameters.AddWithValue("NomeDB", g_NomeDB & "")
+                    MyCMD.Parameters.AddWithValue("RagioneSociale", ConvertiInStringa(g_RagioneSocialeInConfigurazioni) & "")
+
+                End If
+
+                ' The reader from the existence check is still open on this connection and must be
+                ' closed before ExecuteNonQuery, because an ADO.NET connection cannot run another
+                ' command while a reader is open.
+                MySQLWEBSERVICE.Close()
+                MyCMD.CommandText = TraduciQueryPerSQL(g_Comando)
+                MyCMD.Connection = MyCONNWEBSERVICE
+
+                MyCMD.ExecuteNonQuery()
+                MyCMD.Dispose()
 
             End If
 
-            ' The reader from the existence check is still open on this connection and must be
-            ' closed before ExecuteNonQuery, because an ADO.NET connection cannot run another
-            ' command while a reader is open.
-            MySQLWEBSERVICE.Close()
-            MyCMD.CommandText = TraduciQueryPerSQL(g_Comando)
-            MyCMD.Connection = MyCONNWEBSERVICE
-
-            MyCMD.ExecuteNonQuery()
+        Finally
+            If MySQLWEBSERVICE IsNot Nothing Then MySQLWEBSERVICE.Close()
             MyCMD.Dispose()
-
-        End If
-
-        MyCONNWEBSERVICE.Close()
+            MyCONNWEBSERVICE.Close()
+        End Try
     End Sub
 
     Private Sub RiepilogoCucinaWeb_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RiepilogoCucinaWeb.Click
