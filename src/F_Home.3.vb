@@ -72,12 +72,11 @@ Partial Public Class F_Home
         ' Disposing the default instance first makes ShowDialog open a new form, so no state is
         ' left from the last time it was shown.
         F_Configurazioni.Dispose()
-        F_Configurazioni.ShowDialog()
         F_Configurazioni.WindowState = FormWindowState.Normal
+        F_Configurazioni.ActiveControl = F_Configurazioni.RagioneSociale
+        F_Configurazioni.ShowDialog()
 
         Cursor = Cursors.Default
-
-        F_Configurazioni.RagioneSociale.Focus()
 
         On Error GoTo 0
 
@@ -237,6 +236,8 @@ Partial Public Class F_Home
     ''' </summary>
     Private Sub TimerSvegliaConnessione_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TimerSvegliaConnessione.Tick
 
+        Dim Riprovato As Boolean = False
+
         On Error GoTo GestioneErrore
 
 Aggiorna:
@@ -248,11 +249,15 @@ Aggiorna:
         On Error GoTo 0
         Exit Sub
 
+Riapri:
+        Riprovato = True
+        ConnessioneDB.Open()
+        Refresh()
+        GoTo Aggiorna
+
 GestioneErrore:
-        If ConnessioneDB.State = ConnectionState.Closed Then
-            ConnessioneDB.Open()
-            Refresh()
-            GoTo Aggiorna
+        If ConnessioneDB.State = ConnectionState.Closed And Riprovato = False Then
+            Resume Riapri
         End If
 
         MsgBox(Err.Description, MsgBoxStyle.Critical)
@@ -500,9 +505,12 @@ GestioneErrore:
 
             Categoria.Items.Add("----------------------------------------------")
 
+            Err.Clear()
             Do While Rst.Read()
+                If Err.Number <> 0 Then Exit Do
                 ' Empty descriptions are skipped. Items follow the NumeroRiga order.
                 If Rst("Descrizione") <> "" Then Categoria.Items.Add(Rst("Descrizione"))
+                Err.Clear()
             Loop
 
         End If
@@ -538,8 +546,11 @@ GestioneErrore:
 
             Tipologia.Items.Add("----------------------------------------------")
 
+            Err.Clear()
             Do While Rst.Read()
+                If Err.Number <> 0 Then Exit Do
                 If Rst("Descrizione") <> "" Then Tipologia.Items.Add(Rst("Descrizione"))
+                Err.Clear()
             Loop
 
         End If
