@@ -169,8 +169,8 @@ Partial Public Class F_Home
                 GrigliaOspiti.Rows(riga).Cells(0).Value = MyReader("Indice")
                 GrigliaOspiti.Rows(riga).Cells(1).Value = MyReader("Denominazione")
                 GrigliaOspiti.Rows(riga).Cells(2).Value = MyReader("NumeroCamera")
-                GrigliaOspiti.Rows(riga).Cells(3).Value = FormatDateTime(MyReader("DataArrivo"), DateFormat.ShortDate)
-                GrigliaOspiti.Rows(riga).Cells(4).Value = FormatDateTime(MyReader("DataPartenza"), DateFormat.ShortDate)
+                GrigliaOspiti.Rows(riga).Cells(3).Value = If(IsDate(MyReader("DataArrivo")), FormatDateTime(MyReader("DataArrivo"), DateFormat.ShortDate), "")
+                GrigliaOspiti.Rows(riga).Cells(4).Value = If(IsDate(MyReader("DataPartenza")), FormatDateTime(MyReader("DataPartenza"), DateFormat.ShortDate), "")
                 GrigliaOspiti.Rows(riga).Cells(5).Value = MyReader("Trattamento")
                 GrigliaOspiti.Rows(riga).Cells(6).Value = MyReader("Attivo")
 
@@ -442,7 +442,7 @@ Partial Public Class F_Home
         If NumeroColonna.X = 5 Then
             ' A missing or empty guest code compares equal to "", so such rows never open the
             ' guest card.
-            If GrigliaComande.Rows(GrigliaComande.CurrentRow.Index).Cells(1).Value <> "" Then
+            If Convert.ToString(GrigliaComande.Rows(GrigliaComande.CurrentRow.Index).Cells(1).Value) <> "" Then
 
                 ' From this grid the guest card is reached through the guest code, not through
                 ' g_IndiceOspite.
@@ -500,7 +500,11 @@ Partial Public Class F_Home
         TimerNews.Stop()
         TimerNews.Enabled = False
 
-        LeggiTabellaConfigurazioni()
+        Try
+            LeggiTabellaConfigurazioni()
+        Catch ex As Exception
+            ' A failed check leaves the program running without the update notice.
+        End Try
 
 
     End Sub
@@ -511,49 +515,52 @@ Partial Public Class F_Home
     Public Sub LeggiTabellaConfigurazioni()
 
         Dim CnStringa As New OleDbConnection
-        Dim MyReader As OleDbDataReader
+        Dim MyReader As OleDbDataReader = Nothing
         Dim Cmd As New OleDbCommand
 
         CnStringa.ConnectionString = "provider=sqloledb;" & "Data Source=" & "203.0.113.10" & ";" & "Initial Catalog=" & "DBUtentiSyderel" & ";" & "User Id=" & "<USER_ID>" & ";" & "Password=" & "<PASSWORD>;"
 
-        CnStringa.Open()
+        Try
+            CnStringa.Open()
 
-        g_Comando = "Select * From TabellaConfigurazioni Where Indice = 1 "
+            g_Comando = "Select * From TabellaConfigurazioni Where Indice = 1 "
 
-        Cmd.CommandText = TraduciQueryPerSQL(g_Comando)
+            Cmd.CommandText = TraduciQueryPerSQL(g_Comando)
 
-        Cmd.Connection = CnStringa
+            Cmd.Connection = CnStringa
 
-        MyReader = Cmd.ExecuteReader
+            MyReader = Cmd.ExecuteReader
 
-        ' When the row is missing, no notice is shown and no update is forced.
-        If MyReader.HasRows() = True Then
+            ' When the row is missing, no notice is shown and no update is forced.
+            If MyReader.HasRows() = True Then
 
-            MyReader.Read()
+                MyReader.Read()
 
-            ' A newer online version only shows the update box. A minimum version above g_Versione
-            ' stops the program.
-            If MyReader("VersioneOnLine") > g_Versione Then
-                LabelAggiornamento.Text = "On line è disponibile " & vbCrLf & "la versione " & MyReader("VersioneOnLine")
-                GroupBoxAggiornamento.Visible = True
-            End If
+                ' A newer online version only shows the update box. A minimum version above g_Versione
+                ' stops the program.
+                If MyReader("VersioneOnLine") > g_Versione Then
+                    LabelAggiornamento.Text = "On line è disponibile " & vbCrLf & "la versione " & MyReader("VersioneOnLine")
+                    GroupBoxAggiornamento.Visible = True
+                End If
 
-            If MyReader("VersioneMinima") > g_Versione Then
-                MsgBox("Aggiornamento obbligatorio! Per poter continuare ad utilizzare il software è necessario aggiornare ""SydeRel""!", vbExclamation)
-                ' Cancel ends the process at once without the download. OK starts the download,
-                ' closes the form and then ends the process.
-                If MsgBox("Attenzione, il software si chiuderà automaticamente e partirà il download della nuova versione!", vbInformation + vbOKCancel) = vbCancel Then
+                If MyReader("VersioneMinima") > g_Versione Then
+                    MsgBox("Aggiornamento obbligatorio! Per poter continuare ad utilizzare il software è necessario aggiornare ""SydeRel""!", vbExclamation)
+                    ' Cancel ends the process at once without the download. OK starts the download,
+                    ' closes the form and then ends the process.
+                    If MsgBox("Attenzione, il software si chiuderà automaticamente e partirà il download della nuova versione!", vbInformation + vbOKCancel) = vbCancel Then
+                        End
+                    End If
+                    ApriIndirizzo("http://www.aggiornamenti-software.example/download")
+                    Me.Close()
                     End
                 End If
-                ApriIndirizzo("http://www.aggiornamenti-software.example/download")
-                Me.Close()
-                End
+
             End If
 
-        End If
-
-        MyReader.Close()
-        CnStringa.Close()
+        Finally
+            If MyReader IsNot Nothing Then MyReader.Close()
+            CnStringa.Close()
+        End Try
 
     End Sub
 
