@@ -96,6 +96,7 @@ Err_Conversiune:
         Else
             MsgBox("Esportazione completata con errori:" & vbCrLf & Err.Description, MsgBoxStyle.Exclamation)
         End If
+        If oExcel IsNot Nothing Then oExcel.Quit()
     End Sub
 
 End Class
