@@ -21,6 +21,7 @@ Public Class F_ListinoBevande
         ' shows Yes, No and Cancel, and the vbYes and vbNo cases below can match.
         Select Case MsgBox("Salvare le modifiche apportate?", vbOKCancel + vbQuestion + vbAbortRetryIgnore)
             Case vbYes
+                RegistrazioneCompletata = False
                 ' This suppresses the second confirmation inside SalvaArticolo_Click.
                 NoMSGConfermaOperazione = True
                 SalvaArticolo_Click("", AcceptButton)
@@ -463,10 +464,9 @@ MIOERRORE:
 
         If A.X = 8 Then
             If Griglia.CurrentRow.Index > 0 Then
-                ' Moving up lowers this row's Posizione by 1 and raises the row above by 1. For
-                ' example, positions 3 and 2 become 2 and 3.
-                g_Comando = "UPDATE TabellaBevande SET Posizione = " & Val(Griglia.Rows(Griglia.CurrentRow.Index).Cells(7).FormattedValue) - 1 & " Where indice = " & Val(Indice.Text) & ";"
-                g_Comando &= "UPDATE TabellaBevande SET Posizione = " & Val(Griglia.Rows(Griglia.CurrentRow.Index - 1).Cells(7).FormattedValue) + 1 & " Where indice = " & Val(Griglia.Rows(Griglia.CurrentRow.Index - 1).Cells(0).FormattedValue) & ";"
+                ' Moving up numbers the rows again in grid order, with this row and the row above
+                ' swapped, so gaps or equal positions left by deletes and inserts still move it.
+                g_Comando = ComandoPosizioni(Griglia.CurrentRow.Index, Griglia.CurrentRow.Index - 1)
                 Comando.CommandText = TraduciQueryPerSQL(g_Comando)
                 Comando.Connection = ConnessioneDB
                 Comando.ExecuteNonQuery()
@@ -481,8 +481,7 @@ MIOERRORE:
         If A.X = 9 Then
             ' The last row has no row below it, so it cannot move down.
             If Griglia.CurrentRow.Index < Griglia.RowCount - 1 Then
-                g_Comando = "UPDATE TabellaBevande SET Posizione = " & Val(Griglia.Rows(Griglia.CurrentRow.Index).Cells(7).FormattedValue) + 1 & " Where indice = " & Val(Indice.Text) & ";"
-                g_Comando &= "UPDATE TabellaBevande SET Posizione = " & Val(Griglia.Rows(Griglia.CurrentRow.Index + 1).Cells(7).FormattedValue) - 1 & " Where indice = " & Val(Griglia.Rows(Griglia.CurrentRow.Index + 1).Cells(0).FormattedValue) & ";"
+                g_Comando = ComandoPosizioni(Griglia.CurrentRow.Index, Griglia.CurrentRow.Index + 1)
                 Comando.CommandText = TraduciQueryPerSQL(g_Comando)
                 Comando.Connection = ConnessioneDB
                 Comando.ExecuteNonQuery()
@@ -493,6 +492,18 @@ MIOERRORE:
             End If
         End If
     End Sub
+
+    Private Function ComandoPosizioni(Riga As Integer, Altra As Integer) As String
+        Dim Testo As String = ""
+        Dim P As Integer
+        For I As Integer = 0 To Griglia.RowCount - 1
+            P = I
+            If I = Riga Then P = Altra
+            If I = Altra Then P = Riga
+            Testo &= "UPDATE TabellaBevande SET Posizione = " & P & " Where indice = " & Val(Griglia.Rows(I).Cells(0).FormattedValue) & ";"
+        Next
+        Return Testo
+    End Function
 
     ''' <summary>
     ''' The local NomeBevanda hides the text box, hence Me.NomeBevanda in the question.
