@@ -116,6 +116,7 @@ Public Class F_Menu
                 Risultato = True
 
             Case MsgBoxResult.Yes
+                RegistrazioneCompletata = False
                 NoMSGConfermaOperazione = True
                 ' The handler is called directly with placeholder arguments, which it does not
                 ' use. NoMSGConfermaOperazione is set around the call so the save does not ask a
