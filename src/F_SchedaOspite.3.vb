@@ -105,11 +105,13 @@ Partial Public Class F_SchedaOspite
         If GenerazioneCodiceIdentificativoOspiteNonRiuscita = True Then
             Me.CodiceIdentificativo.Text = ""
             MsgBox("Attenzione, si sono verificati dei problemi durante la generazione del codice identificativo dell'ospite. Ritentare in un secondo momento!", MsgBoxStyle.Critical)
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
 
         If Me.CodiceIdentificativo.Text = "" Then
             MsgBox("Attenzione, codice identificativo ospite mancante!", MsgBoxStyle.Critical)
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
 
