@@ -12,8 +12,10 @@ Public Class MenuCompleto
     Dim CategoriaInserita As String
 
     Private Sub MenuCompleto_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportEnd
+        If Not LogoFull.Image Is Nothing Then LogoFull.Image.Dispose()
         LogoFull.Image = Nothing
         LogoFull.Dispose()
+        If Not reader Is Nothing Then reader.Close()
     End Sub
 
     Private Sub MenuCompleto_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
