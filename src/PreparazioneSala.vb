@@ -8,6 +8,7 @@ Public Class PreparazioneSala
 
   Private sqlString As String
     Private reader As OleDbDataReader
+    Private comandoLettura As OleDbCommand
     Private NumeroRiga As Integer
 
 
@@ -18,6 +19,9 @@ Public Class PreparazioneSala
 
 
     'Pulisco le variabili che ho utilizzato per riempire il report
+    If Not reader Is Nothing Then reader.Close()
+    If Not comandoLettura Is Nothing Then comandoLettura.Dispose()
+    If Not Me.LogoFull.Image Is Nothing Then Me.LogoFull.Image.Dispose()
     Me.LogoFull.Image = Nothing
     Me.LogoFull.Dispose()
 
@@ -28,7 +32,6 @@ Public Class PreparazioneSala
   'Quando cade l'evento
   '--------------------------------------------------------------------------
   Private Sub PreparazioneSala_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
-        Dim cmd As New OleDbCommand
 
         'Seleziono l'immagine da usare come logo e la carico nel report
 
@@ -51,8 +54,8 @@ Public Class PreparazioneSala
         'Dato che andro' a fare delle selezioni particolari, istanzio la stringa di sql in un oggetto DataReader
         sqlString = ("Select  FIRST(TabellaComande.NumeroCamera) as NumeroCamera, FIRST(TabellaComande.Informazioni) as Informazioni, FIRST(TabellaComande.NumeroCameraNumerico) as NumeroCameraNumerico, FIRST(TabellaDettaglioSoggiorni.Trattamento) as Trattamento, FIRST(TabellaDettaglioSoggiorni.NumeroAdultiColazione) as NumeroAdultiColazione, FIRST(TabellaDettaglioSoggiorni.NumeroBambiniColazione) as NumeroBambiniColazione, FIRST(TabellaDettaglioSoggiorni.NumeroAdultiPranzo) as NumeroAdultiPranzo, FIRST(TabellaDettaglioSoggiorni.NumeroBambiniPranzo) as NumeroBambiniPranzo, FIRST(TabellaDettaglioSoggiorni.NumeroAdultiCena) as NumeroAdultiCena, FIRST(TabellaDettaglioSoggiorni.NumeroBambiniCena) as NumeroBambiniCena, FIRST(TabellaComande.FasciaOraria" & g_TipoPerStampaComandeTMP & ") as FasciaOraria, FIRST(TabellaComande.CampoGenerico" & g_TipoPerStampaComandeTMP & ") as CampoGenerico FROM TabellaRigheComande INNER JOIN TabellaComande ON TabellaComande.Indice = TabellaRigheComande.IndiceComanda and TabellaComande.Data = TabellaRigheComande.DataComanda INNER JOIN TabellaDettaglioSoggiorni ON TabellaDettaglioSoggiorni.CodiceIdentificativo = TabellaComande.CodiceIdentificativo and TabellaDettaglioSoggiorni.NumeroCamera = TabellaComande.NumeroCamera and TabellaDettaglioSoggiorni.Data = TabellaComande.Data WHERE TabellaRigheComande.DataComanda = datevalue('" & g_DataPerStampaTMP & "') and TabellaRigheComande.Tipo = '" & g_TipoPerStampaComandeTMP & "' and (TabellaRigheComande.Qta > 0 or TabellaComande.Annotazioni" & g_TipoPerStampaComandeTMP & " <> '') GROUP BY TabellaComande.NumeroCamera Order BY FasciaOraria, NumeroCameraNumerico")
         sqlString = TraduciQueryPerSQL(sqlString)
-        cmd = New OleDbCommand(sqlString, ConnessioneDB)
-        reader = cmd.ExecuteReader
+        comandoLettura = New OleDbCommand(sqlString, ConnessioneDB)
+        reader = comandoLettura.ExecuteReader
         ' Rows are read straight from the open reader while the report runs.
         Me.DataSource = reader
         Me.LabelGiorno.Text = g_TipoPerStampaComandeTMP & " del " & g_DataPerStampaTMP
@@ -87,7 +90,7 @@ Public Class PreparazioneSala
         If Trim(Me.FasciaOraria.Text) <> "" Then Me.InformazioniComanda.Text = Me.InformazioniComanda.Text & Me.FasciaOraria.Text
 
         If Trim(Me.CampoGenerico.Text) <> "" Then
-            If Me.FasciaOraria.Text <> "" Then
+            If Trim(Me.FasciaOraria.Text) <> "" Then
                 Me.InformazioniComanda.Text = Me.InformazioniComanda.Text & " / " & Me.CampoGenerico.Text
             Else
                 Me.InformazioniComanda.Text = Me.InformazioniComanda.Text & Me.CampoGenerico.Text
