@@ -4,8 +4,12 @@
 Partial Public Class RiepilogoCucina
     Private sqlString As String
     Dim reader As OleDb.OleDbDataReader
+    Dim comandoDB As OleDb.OleDbCommand
     Dim SottoReportDettaglioComande As New SRDettaglioComande
     Private Sub RiepilogoCucina_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
+        If reader IsNot Nothing Then reader.Close()
+        If comandoDB IsNot Nothing Then comandoDB.Dispose()
+        If Me.LogoFull.Image IsNot Nothing Then Me.LogoFull.Image.Dispose()
         Me.LogoFull.Image = Nothing
         Me.LogoFull.Dispose()
     End Sub
@@ -37,7 +41,7 @@ On Error Resume Next
 
         sqlString = Funzioni.TraduciQueryPerSQL(sqlString)
 
-        Dim comandoDB As New OleDb.OleDbCommand(sqlString, DichiarazioniGenerali.ConnessioneDB)
+        comandoDB = New OleDb.OleDbCommand(sqlString, DichiarazioniGenerali.ConnessioneDB)
         reader = comandoDB.ExecuteReader()
 
         Me.DataSource = reader
@@ -89,6 +93,8 @@ On Error Resume Next
     Private Sub GroupFooter2_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles GroupFooter2.Format
         If AnnotazioniPerCucina.Text = "" Then
             GroupFooter2.Visible = False
+        Else
+            GroupFooter2.Visible = True
         End If
     End Sub
 
