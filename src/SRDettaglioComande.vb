@@ -41,6 +41,9 @@ Public Class SRDettaglioComande
 
     Private Sub Detail1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail1.Format
 
+        ' The separator is shown again on every row outside the detailed mode, after a collapsed
+        ' row has hidden it.
+        Line1.Visible = (g_TipoStampaCucina <> "Dettagliata")
         ' A row with no notes and zero quantity is collapsed to zero height so it takes no space.
         If (Annotazioni.Text = "") And (ConvertiInNumeroPerDB(TotaleQta.Text) = 0) Then
             Detail1.Height = 0
@@ -86,7 +89,7 @@ Public Class SRDettaglioComande
         End If
 
         If (Trim(CampoGenerico.Text) <> "") Then
-            If (FasciaOraria.Text <> "") Then
+            If (Trim(FasciaOraria.Text) <> "") Then
                 InformazioniComanda.Text = InformazioniComanda.Text & " / " & CampoGenerico.Text
             Else
                 InformazioniComanda.Text = InformazioniComanda.Text & CampoGenerico.Text
