@@ -15,6 +15,7 @@ Partial Public Class F_Configurazioni
             Case MsgBoxResult.Yes
                 ' Calls the save handler directly; whether the save went through is read only from
                 ' RegistrazioneCompletata afterwards.
+                RegistrazioneCompletata = False
                 Call SalvaConfigurazione_Click("", AcceptButton)
 
                 If RegistrazioneCompletata Then

@@ -10,6 +10,7 @@ Partial Public Class F_SchedaOspite
 
         Select Case MsgBox("Salvare le modifiche apportate?", MsgBoxStyle.Question + vbYesNoCancel)
             Case MsgBoxResult.Yes
+                RegistrazioneCompletata = False
                 NoMSGConfermaOperazione = True
                 ' The flag is raised only for the duration of the save call and cleared right
                 ' after, so it does not outlast this prompt.
