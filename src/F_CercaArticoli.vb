@@ -432,7 +432,9 @@ Public Class F_CercaArticoli
 
         If Cursore.HasRows Then
 
+            Err.Clear()
             Do While Cursore.Read()
+                If Err.Number <> 0 Then Exit Do
 
                 If Cursore("Descrizione") <> "" Then
 
@@ -440,6 +442,7 @@ Public Class F_CercaArticoli
 
                 End If
 
+                Err.Clear()
             Loop
 
         End If

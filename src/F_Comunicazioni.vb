@@ -94,8 +94,11 @@ Public Class F_Comunicazioni
         ApriDBC1 = ComandoOspiti.ExecuteReader
 
         If ApriDBC1.HasRows Then
+            Err.Clear()
             While ApriDBC1.Read()
+                If Err.Number <> 0 Then Exit While
                 Ospite.Items.Add("Camera: " & ApriDBC1("NumeroCamera") & " (" & ApriDBC1("CodiceIdentificativo") & ")")
+                Err.Clear()
             End While
         End If
 

@@ -140,9 +140,12 @@ Public Class F_ListinoBevande
         Comando.Connection = ConnessioneDB
         Lettore = Comando.ExecuteReader()
         If Lettore.HasRows Then
+            Err.Clear()
             Do While Lettore.Read()
+                If Err.Number <> 0 Then Exit Do
                 ' Empty descriptions are skipped because the blank entry is already first.
                 If Lettore.Item("Descrizione") <> "" Then Categoria.Items.Add(Lettore.Item("Descrizione"))
+                Err.Clear()
             Loop
         End If
         Lettore.Close()

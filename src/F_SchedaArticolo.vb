@@ -218,8 +218,11 @@ Public Class F_SchedaArticolo
         Comando.Connection = ConnessioneDB
         Comando.Parameters.AddWithValue("@RiferimentoCombo", Riferimento)
         Lettore = Comando.ExecuteReader()
+        Err.Clear()
         Do While Lettore.Read()
+            If Err.Number <> 0 Then Exit Do
             If Convert.ToString(Lettore.Item("Descrizione")) <> "" Then Combo.Items.Add(Lettore.Item("Descrizione"))
+            Err.Clear()
         Loop
         Lettore.Close()
         Combo.Text = UC
