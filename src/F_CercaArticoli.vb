@@ -210,6 +210,7 @@ Public Class F_CercaArticoli
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            Exit Sub
         Finally
         End Try
 
