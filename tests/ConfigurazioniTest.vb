@@ -192,6 +192,44 @@ Public Class ConfigurazioniTest
     End Sub
 
     <Fact>
+    Public Sub Bevande_SpostataDopoUnaCancellazioneEModificaRifiutataNonPersa()
+        Const DB = "config_bevande_ordine"
+        Accedi(DB)
+        Dim Aperta As Boolean
+        Try
+            SuUI(Sub()
+                     Moduli.F_Home.Show()
+                     Guida(Sub() Moduli.F_Home.ListinoBevande.PerformClick(), Nothing,
+                           Sub(F)
+                               Dim L = Moduli.F_ListinoBevande
+                               L.ConfiguraCategoria.PerformClick()
+                               L.GetType.GetMethod("OnActivated", Privato).Invoke(L, {EventArgs.Empty})
+                               For Each B In {"Acqua", "Birra", "Vino"}
+                                   L.NomeBevanda.Text = B : L.Categoria.Text = "Bevande"
+                                   L.SalvaArticolo.PerformClick()
+                               Next
+                               ClicGriglia(L, L.Griglia, 1, 10)
+                               ClicGriglia(L, L.Griglia, 1, 8)
+                               ClicGriglia(L, L.Griglia, 0, 2)
+                               L.NomeBevanda.Text = ""
+                               Aperta = True
+                               AddHandler L.FormClosing, Sub() Aperta = False
+                               L.Chiudi.PerformClick()
+                               Assert.True(Aperta)
+                               L.NomeBevanda.Text = "Vino rosso"
+                               L.Chiudi.PerformClick()
+                           End Sub,
+                           Sub(F) Lista({"Bevande"}))
+                 End Sub)
+            Assert.False(Aperta)
+            Assert.Equal({"Salvare le modifiche apportate?", "Attenzione, cancellare la bevanda: Birra ?", "Salvare le modifiche apportate?", "Attenzione, inserire la descrizione della bevanda.", "Salvare le modifiche apportate?"}, Messaggi)
+            Assert.Equal({"Vino rosso 0", "Acqua 1"}, Colonna(DB, "SELECT nomebevanda || ' ' || posizione FROM tabellabevande ORDER BY posizione, nomebevanda"))
+        Finally
+            SuUI(Sub() Moduli.F_Home.Dispose())
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Comunicazione_SalvataEInviata()
         Const DB = "config_comunicazioni"
         Accedi(DB)
