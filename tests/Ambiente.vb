@@ -34,7 +34,7 @@ Friend Module Ambiente
                      End Try
                      Fatto.Set()
                  End Sub)
-        Fatto.Wait()
+        If Not Fatto.Wait(TimeSpan.FromMinutes(2)) Then Throw New TimeoutException("The UI thread did not finish within two minutes (a hung form).")
         If Errore IsNot Nothing Then Throw New Exception(Errore.ToString, Errore)
     End Sub
 

@@ -157,4 +157,21 @@ Public Class HomeTest
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ListeArticoli_ConnessioneChiusaNonBloccaLaFinestra()
+        Apri("home_liste", "")
+        Try
+            SuUI(Sub()
+                     Dim H = Moduli.F_Home
+                     ConnessioneDB.Close()
+                     H.CaricaComboCategorie()
+                     H.CaricaComboTipologie()
+                     ConnessioneDB.Open()
+                     Assert.Equal("Categoria|Tipologia", H.Categoria.Text & "|" & H.Tipologia.Text)
+                 End Sub)
+        Finally
+            Chiudi()
+        End Try
+    End Sub
+
 End Class
