@@ -125,7 +125,7 @@ Public Class StampeTest
         Dati()
         Dim Pdf = IO.Path.Combine(IO.Path.GetTempPath(), "stampe_riepilogo.pdf")
         IO.File.Delete(Pdf)
-        Dim Semplice As String = Nothing
+        Dim Semplice As String = Nothing, Esportato As List(Of String) = Nothing
         SuUI(Sub()
                  RispondiDialoghi(Scrivi("15/06/2026"))
                  Moduli.F_Home.ColazioneToolStripMenuItem1.PerformClick()
@@ -133,14 +133,20 @@ Public Class StampeTest
                  RispondiDialoghi(Scrivi("15/06/2026"))
                  Moduli.F_Home.PranzoDettagliatoToolStripMenuItem.PerformClick()
                  RispondiDialoghi(Scrivi(Pdf))
-                 Moduli.F_AnteprimaDiStampa.Viewer1.Controls.OfType(Of ToolStrip).Single.Items.Cast(Of ToolStripItem).Single(Function(I) I.Text = "Esporta in PDF").PerformClick()
+                 Dim Esporta = Moduli.F_AnteprimaDiStampa.Viewer1.Controls.OfType(Of ToolStrip).Single.Items.Cast(Of ToolStripItem).Single(Function(I) I.Text = "Esporta in PDF")
+                 Esporta.PerformClick()
+                 Esportato = Messaggi.ToList
+                 RispondiDialoghi(Scrivi("/proc/stampe_riepilogo.pdf"))
+                 Esporta.PerformClick()
                  Moduli.F_AnteprimaDiStampa.Dispose()
                  Moduli.F_Home.Dispose()
              End Sub)
+        Assert.Contains("/proc/stampe_riepilogo.pdf", Messaggi.Last)
+        Assert.DoesNotContain("Esportazione Effettuata!", Messaggi)
         Assert.Contains("Comande del 15/06/2026 (Colazione)", Semplice)
         Assert.Contains("Cornetto", Semplice)
         Assert.DoesNotContain("Cappuccino", Semplice)
-        Assert.Contains("Esportazione Effettuata!", Messaggi)
+        Assert.Contains("Esportazione Effettuata!", Esportato)
         Dim Testo = Avvia("pdftotext", "-layout " & Pdf & " -")
         For Each Parte In {"Comande del 15/06/2026 (Pranzo)", "2        Lasagne", "Insalata mista", "Pasta fresca del giorno", "» Camera: 101", "(12:30 / T5)", "Senza glutine", "» Camera: 102", "(13:00)"}
             Assert.Contains(Parte, Testo)
