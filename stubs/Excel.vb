@@ -1,5 +1,5 @@
 ' Stand-in for Microsoft Excel's automation object (CreateObject("Excel.Application")): only the members
-' that F_Home.8.vb calls. The workbook is written as .xlsx through ClosedXML; the caller never shows Excel.
+' that F_Home.EsportaArticoliExcel.vb calls. The workbook is written as .xlsx through ClosedXML; the caller never shows Excel.
 Namespace Global.Excel
 
     <System.Runtime.InteropServices.ProgId("Excel.Application")>
