@@ -67,7 +67,6 @@ Public Class Avvio
     End Sub
 
     Private Sub User_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles User.KeyPress
-        ' Keys.Enter is 13, the same value as the carriage return tested below.
         Dim keyAscii As Short = CShort(Asc(e.KeyChar))
 
         If keyAscii = System.Windows.Forms.Keys.Enter Then
@@ -82,7 +81,7 @@ Public Class Avvio
         End If
 
         ' Marking Enter as handled stops the text box from processing the key any further.
-        e.Handled = (keyAscii = 13)
+        e.Handled = (keyAscii = Keys.Enter)
 
     End Sub
 
@@ -93,7 +92,7 @@ Public Class Avvio
             Call Accedi_Click("", Me.AcceptButton)
         End If
 
-        e.Handled = (keyAscii = 13)
+        e.Handled = (keyAscii = Keys.Enter)
 
     End Sub
 

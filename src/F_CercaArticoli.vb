@@ -267,7 +267,7 @@ Public Class F_CercaArticoli
 
         tasto = Asc(e.KeyChar)
 
-        If tasto = 27 Then 'ESCAPE
+        If tasto = Keys.Escape Then 'ESCAPE
             PulisciCampi()
             CampoRicerca.Focus()
         End If

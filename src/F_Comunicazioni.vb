@@ -424,7 +424,7 @@ Errore:
                 Comunicazione.Focus()
         End Select
         ' Overrides the value set above: only a carriage return is swallowed.
-        e.Handled = Convert.ToInt32(e.KeyChar) = 13
+        e.Handled = Convert.ToInt32(e.KeyChar) = Keys.Enter
     End Sub
 
     Private Sub Oggetto_TextChanged(sender As Object, e As EventArgs) Handles Oggetto.TextChanged

@@ -397,7 +397,7 @@ MIOERRORE:
     Private Sub Griglia_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Griglia.KeyPress
         Dim asckk As Short
         asckk = Asc(e.KeyChar)
-        If asckk = 27 Then PulisciCampi()
+        If asckk = Keys.Escape Then PulisciCampi()
     End Sub
 
     ''' <summary>
@@ -585,18 +585,18 @@ MIOERRORE:
     Private Sub Descrizione_KeyPress(sender As Object, e As KeyPressEventArgs) Handles NomeBevanda.KeyPress
         Dim asckk As Short
         asckk = Asc(e.KeyChar)
-        If asckk = 13 Then
+        If asckk = Keys.Enter Then
             e.Handled = True
             Categoria.Focus()
         End If
-        e.Handled = Convert.ToInt32(e.KeyChar) = 13
+        e.Handled = Convert.ToInt32(e.KeyChar) = Keys.Enter
     End Sub
 
     Private Sub Categoria_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Categoria.KeyPress
         Dim asckk As Short
         asckk = Asc(e.KeyChar)
-        If asckk = 13 Then Prezzo.Focus()
-        e.Handled = Convert.ToInt32(e.KeyChar) = 13
+        If asckk = Keys.Enter Then Prezzo.Focus()
+        e.Handled = Convert.ToInt32(e.KeyChar) = Keys.Enter
     End Sub
 
     Private Sub Prezzo_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Prezzo.KeyPress
@@ -606,8 +606,8 @@ MIOERRORE:
         If asckk = 46 Or asckk = 44 Then
             e.KeyChar = ","c
         End If
-        If asckk = 13 Then Annotazioni.Focus()
-        e.Handled = Convert.ToInt32(e.KeyChar) = 13
+        If asckk = Keys.Enter Then Annotazioni.Focus()
+        e.Handled = Convert.ToInt32(e.KeyChar) = Keys.Enter
     End Sub
 
 

@@ -395,7 +395,7 @@ MIOERRORE:
     End Sub
 
     Private Sub OrdinamentoNumerico_KeyPress(sender As Object, e As KeyPressEventArgs) Handles OrdinamentoNumerico.KeyPress
-        If Not Char.IsDigit(e.KeyChar) And Asc(e.KeyChar) <> 8 Then e.Handled = True
+        If Not Char.IsDigit(e.KeyChar) And Asc(e.KeyChar) <> Keys.Back Then e.Handled = True
     End Sub
 
     Private Sub Aggiungi_Click(sender As Object, e As EventArgs) Handles AggiungiIngrediente.Click, AggiungiAllergene.Click

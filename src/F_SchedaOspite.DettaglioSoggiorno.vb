@@ -262,7 +262,7 @@ Partial Public Class F_SchedaOspite
     ''' shown), contacts, e-mail, notes.
     ''' </summary>
     Private Sub CampiOspite_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Trattamento.KeyPress, NumeroAdulti.KeyPress, NumeroBambini.KeyPress, NumeroSeggioloni.KeyPress, Recapiti.KeyPress, Email.KeyPress
-        If Convert.ToInt32(e.KeyChar) <> 13 Then Exit Sub
+        If Convert.ToInt32(e.KeyChar) <> Keys.Enter Then Exit Sub
         e.Handled = True
         If sender Is Trattamento Then
             NumeroAdulti.Focus()

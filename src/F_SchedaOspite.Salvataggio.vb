@@ -536,12 +536,12 @@ ErroreSalvaOspite:
     ''' </summary>
     Private Sub Denominazione_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Denominazione.KeyPress
         Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
-        If KeyAscii = 13 Then
+        If KeyAscii = Keys.Enter Then
             Me.NumeroCamera.Focus()
 
         End If
         Dim CodiceTasto As Integer = Convert.ToInt32(e.KeyChar)
-        e.Handled = CodiceTasto = 13
+        e.Handled = CodiceTasto = Keys.Enter
     End Sub
 
     ''' <summary>
@@ -550,11 +550,11 @@ ErroreSalvaOspite:
     Private Sub NumeroCamera_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles NumeroCamera.KeyPress
         Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
 
-        If KeyAscii = 13 Then
+        If KeyAscii = Keys.Enter Then
             Me.Trattamento.Focus()
         End If
         Dim CodiceTasto As Integer = Convert.ToInt32(e.KeyChar)
-        e.Handled = CodiceTasto = 13
+        e.Handled = CodiceTasto = Keys.Enter
     End Sub
 
 End Class
