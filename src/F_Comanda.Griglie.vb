@@ -133,7 +133,7 @@ Partial Public Class F_Comanda
 
         Dim m As DataGridViewTextBoxColumn
         Dim n As DataGridViewTextBoxColumn
-        Dim Chksmall As DataGridViewButtonColumn
+        Dim BottoncinoColazione As DataGridViewButtonColumn
         Dim Combo As DataGridViewComboBoxColumn
 
 
@@ -166,8 +166,8 @@ Partial Public Class F_Comanda
             .ReadOnly = True
         End With
 
-        Chksmall = New DataGridViewButtonColumn
-        With Chksmall
+        BottoncinoColazione = New DataGridViewButtonColumn
+        With BottoncinoColazione
             .Text = "Apri"
             .DefaultCellStyle.Font = New Font("Verdana", 8, FontStyle.Regular)
             .DefaultCellStyle.ForeColor = Color.FromArgb(64, 64, 64)
@@ -206,7 +206,7 @@ Partial Public Class F_Comanda
         GrigliaColazione.Columns.Insert(0, m)
         GrigliaColazione.Columns.Insert(1, n)
         GrigliaColazione.Columns.Insert(2, Colonna1)
-        GrigliaColazione.Columns.Insert(3, Chksmall)
+        GrigliaColazione.Columns.Insert(3, BottoncinoColazione)
         GrigliaColazione.Columns.Insert(4, Combo)
 
         ' Sorting is disabled so that rows keep the menu's Ordine sequence.

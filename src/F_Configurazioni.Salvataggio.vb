@@ -218,15 +218,15 @@ Partial Public Class F_Configurazioni
 
     Public Sub CaricaStampanti()
         Dim pts As New PageSettings()
-        Dim fuoridi As PrinterSettings.StringCollection
+        Dim StampantiInstallate As PrinterSettings.StringCollection
         Dim i As Integer
 
-        fuoridi = PrinterSettings.InstalledPrinters
+        StampantiInstallate = PrinterSettings.InstalledPrinters
 
         StampantePerComande.Items.Add("")
 
-        For i = 0 To fuoridi.Count - 1
-            StampantePerComande.Items.Add(fuoridi(i))
+        For i = 0 To StampantiInstallate.Count - 1
+            StampantePerComande.Items.Add(StampantiInstallate(i))
         Next
     End Sub
 
