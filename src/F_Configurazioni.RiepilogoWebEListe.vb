@@ -10,7 +10,7 @@ Partial Public Class F_Configurazioni
         Dim MyCMD As New OleDbCommand
         Dim MySQLWEBSERVICE As OleDbDataReader = Nothing
 
-        MyCONNWEBSERVICE.ConnectionString = "provider=sqloledb;Data Source=203.0.113.10;Initial Catalog=WebServiceSyderel;User Id=<user>;Password=<password>;"
+        MyCONNWEBSERVICE.ConnectionString = "provider=sqloledb;Data Source=203.0.113.10;Initial Catalog=WebServiceSyderel;User Id=" & Configuration.ConfigurationManager.AppSettings("UtenteWebService") & ";Password=" & Configuration.ConfigurationManager.AppSettings("PasswordWebService") & ";"
         ' The connection is opened for both branches and closed in Finally, also after a failing
         ' step. There is no Catch here, so the failure still goes up to the caller.
         Try

@@ -270,8 +270,8 @@ Partial Public Class F_Configurazioni
                            "provider=sqloledb;" & _
                            "Data Source=203.0.113.10;" & _
                            "Initial Catalog=DBUtentiSyderel;" & _
-                           "User Id=<user-id>;" & _
-                           "Password=<password>;"
+                           "User Id=" & Configuration.ConfigurationManager.AppSettings("UtenteDBUtentiConfigurazioni") & ";" & _
+                           "Password=" & Configuration.ConfigurationManager.AppSettings("PasswordDBUtentiConfigurazioni") & ";"
 
         ConnessioneDB.Open()
 

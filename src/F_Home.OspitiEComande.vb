@@ -518,7 +518,7 @@ Partial Public Class F_Home
         Dim MyReader As OleDbDataReader = Nothing
         Dim Cmd As New OleDbCommand
 
-        CnStringa.ConnectionString = "provider=sqloledb;" & "Data Source=" & "203.0.113.10" & ";" & "Initial Catalog=" & "DBUtentiSyderel" & ";" & "User Id=" & "<USER_ID>" & ";" & "Password=" & "<PASSWORD>;"
+        CnStringa.ConnectionString = "provider=sqloledb;" & "Data Source=" & "203.0.113.10" & ";" & "Initial Catalog=" & "DBUtentiSyderel" & ";" & "User Id=" & Configuration.ConfigurationManager.AppSettings("UtenteVersioneOnline") & ";" & "Password=" & Configuration.ConfigurationManager.AppSettings("PasswordVersioneOnline") & ";"
 
         Try
             CnStringa.Open()
