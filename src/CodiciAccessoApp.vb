@@ -10,4 +10,8 @@ Public Class CodiciAccessoApp
         Me.DataSource = New System.Data.OleDb.OleDbCommand(TraduciQueryPerSQL("Select MessaggioStampaCodiciAccessoApp From TabellaConfigurazioni where indice = 1"), ConnessioneDB).ExecuteReader()
     End Sub
 
+    Private Sub CodiciAccessoApp_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportEnd
+        Me.DataSource.Close()
+    End Sub
+
 End Class

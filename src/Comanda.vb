@@ -62,6 +62,10 @@ Public Class Comanda
     End Sub
 
 
+    Private Sub Comanda_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportEnd
+        If Not reader Is Nothing Then reader.Close()
+    End Sub
+
     Private Sub GroupFooter1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles GroupFooter1.Format
         ' The notes footer is hidden when the meal's notes are empty.
         If Annotazioni.Text = "" Then

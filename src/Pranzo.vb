@@ -12,6 +12,10 @@ Public Class Pranzo
         Me.DataSource = Comando.ExecuteReader()
     End Sub
 
+    Private Sub Pranzo_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportEnd
+        Me.DataSource.Close()
+    End Sub
+
     Private Sub Detail1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail1.Format
         ' As in MenuCompleto: heading and line only on the first dish of each category.
         Line1.Visible = (Categoria.Text <> CategoriaInserita)

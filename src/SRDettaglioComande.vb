@@ -39,6 +39,10 @@ Public Class SRDettaglioComande
 
     End Sub
 
+    Private Sub SottoReportDettaglioComande_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
+        If Not reader Is Nothing Then reader.Close()
+    End Sub
+
     Private Sub Detail1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail1.Format
 
         ' The separator is shown again on every row outside the detailed mode, after a collapsed

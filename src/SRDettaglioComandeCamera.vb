@@ -12,4 +12,8 @@ Public Class SRDettaglioComandeCamera
         ReportFooter1.Visible = (Annotazioni.Text <> "")
     End Sub
 
+    Private Sub SRDettaglioComandeCamera_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
+        Me.DataSource.Close()
+    End Sub
+
 End Class
